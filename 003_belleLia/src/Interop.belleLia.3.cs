@@ -93,5 +93,34 @@ namespace belleLia
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x6003002b)]
         public virtual extern bool ReadingsListLoadFnB([In, MarshalAs(UnmanagedType.BStr)] string psName, [In, MarshalAs(UnmanagedType.BStr)] string psReadingsField, [In, MarshalAs(UnmanagedType.BStr), Optional] string psNameField, [In] bool pbCompactOnSave = true);
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [DispId(0x68030006)]
+        public virtual extern void set_ParentTableErrorField([In, Out, MarshalAs(UnmanagedType.BStr)] ref string psParentTableErrorField);
+
+        // Properties
+        [DispId(0x6803001d)]
+        [IndexerName("CellColor")]
+        public virtual extern int this[[In] int plCol, [In] int plRow] { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803001d)] set; }
+        [DispId(0x6803001c)]
+        public virtual extern int CurrentRow { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803001c)] get; }
+        [DispId(0x68030015)]
+        public virtual extern int ErrorCol { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030015)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030015)] set; }
+        [DispId(0x68030014)]
+        public virtual extern int ErrorRow { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030014)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030014)] set; }
+        [DispId(0x68030010)]
+        public virtual extern short FirstVisibleFieldPs { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030010)] get; }
+        [DispId(0x6803000f)]
+        public virtual extern bool ForceSave { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000f)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000f)] set; }
+        [DispId(0x6803000b)]
+        public virtual extern bool IsManualEntryMode { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000b)] get; }
+        [DispId(0x68030008)]
+        public virtual extern DAO.Recordset ParentRecord { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030008)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x68030000)]
+        public virtual extern string TableName { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030000)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+        [DispId(0x68030035)]
+        public virtual extern int CurrentCol { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030035)] get; }
+
+        // Events
+        public virtual extern event __clsGridData_GetProjectEventHandler GetProject;
     }
 }

@@ -82,7 +82,7 @@ namespace belleLia
     [Guid("4206ECF2-8480-4151-9473-E17A50DEAED3")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [ComConversionLoss()]
-    public interface clsGridData___v0
+    public interface clsGridData
     {
         /// <summary>
         /// The order of members in this interface sets their slots in the COM vtable, so moving,

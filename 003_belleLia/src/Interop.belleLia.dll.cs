@@ -164,5 +164,7 @@ namespace belleLia {
         gr_App_Output_SiteMap = 799,
         
         gr_App_Output_DataExport = 882,
+        
+        gr_AppLogPlot = 1,
     }
 }

@@ -11,7 +11,7 @@ namespace belleLia
 	[ComImport]
 	[Guid("DB135C09-9DE6-4E9A-B870-1451FAF9A625")]
 	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
-	public interface clsBelleliaConfig___v0
+	public interface clsBelleliaConfig
 	{
 		/// <summary>
 		/// Read-only: no setter is declared, so assigning from managed code will not compile.

@@ -1,0 +1,6 @@
+namespace belleLia
+{
+    public interface clsSoilClass
+    {
+    }
+}
