@@ -86,6 +86,12 @@ Namespace Global._Velbelor.CptTool
 
 #Region " Filter "
 
+        ''' <summary>The fields of the readings of a point that have a depth, in depth order.</summary>
+        Private Function ReadingsByDepthFnDT(ByVal sFields As String, ByVal sPoint As String) As DataTable
+            Dim sSql As String = " SELECT " & sFields & " FROM " & mFields.CptDataTable & " WHERE PointID = ? AND Depth IS NOT NULL"
+            Return mRecHandle.RunSelectFnDT(clsDgCom.AddBelleliaProjectIDInSqlWhere(sSql) & " ORDER BY Depth", sPoint)
+        End Function
+
         ''' <summary>
         ''' For every CPT point, in depth order, keeps the first reading and deletes each reading
         ''' less than Filter_Interval below the last one kept. A blank or 0 interval deletes nothing.
@@ -93,13 +99,11 @@ Namespace Global._Velbelor.CptTool
         Public Sub CptFilter()
             Dim dInterval As Double = clsDgCom.ZFnD(GlobalParameterFnO("Filter_Interval"))
             If dInterval <= 0 Then Exit Sub
-            Dim sSelect As String = " SELECT BelleliaRecID, Depth FROM " & mFields.CptDataTable & " WHERE PointID = ? AND Depth IS NOT NULL"
             Dim sDelete As String = " DELETE FROM " & mFields.CptDataTable & " WHERE BelleliaRecID = ?"
-            sSelect = clsDgCom.AddBelleliaProjectIDInSqlWhere(sSelect) & " ORDER BY Depth"
             sDelete = clsDgCom.AddBelleliaProjectIDInSqlWhere(sDelete)
             For Each sPoint As String In TablePointsFnL(mFields.CptDataTable)
                 Dim dLastKept As Double = Double.NegativeInfinity
-                For Each oRow As DataRow In mRecHandle.RunSelectFnDT(sSelect, sPoint).Rows
+                For Each oRow As DataRow In ReadingsByDepthFnDT("BelleliaRecID, Depth", sPoint).Rows
                     ' Rounded, so that depths such as 0.1 and 0.3 stay 0.2 apart.
                     If Math.Round(oRow("Depth") - dLastKept, 6) < dInterval Then
                         mRecHandle.RunExecute(sDelete, oRow("BelleliaRecID"))
@@ -156,12 +160,10 @@ Namespace Global._Velbelor.CptTool
         ''' inclination counts as 0 degrees.
         ''' </summary>
         Private Sub CorrectDepths(ByVal lPoints As IEnumerable(Of String))
-            Dim sSelect As String = " SELECT BelleliaRecID, Depth, Inclination FROM " & mFields.CptDataTable & " WHERE PointID = ? AND Depth IS NOT NULL"
             Dim sUpdate As String = " UPDATE " & mFields.CptDataTable & " SET Corrected_Depth = ? WHERE BelleliaRecID = ?"
-            sSelect = clsDgCom.AddBelleliaProjectIDInSqlWhere(sSelect) & " ORDER BY Depth"
             sUpdate = clsDgCom.AddBelleliaProjectIDInSqlWhere(sUpdate)
             For Each sPoint As String In lPoints
-                Dim oRows As DataRowCollection = mRecHandle.RunSelectFnDT(sSelect, sPoint).Rows
+                Dim oRows As DataRowCollection = ReadingsByDepthFnDT("BelleliaRecID, Depth, Inclination", sPoint).Rows
                 Dim dCorrectedDepth As Double
                 For i As Integer = 0 To oRows.Count - 1
                     If i = 0 Then
