@@ -205,10 +205,13 @@ Namespace Global._Velbelor.CptTool
             Dim dAreaRatio As Double = clsDgCom.ZFnD(GlobalParameterFnO("Area_Ratio"))
             Dim dtDescConsistency As DataTable = DescConsistencyFnDT()
             Dim gsDataA As Object(,) = clsDgCom.gsDataA
+            Dim dicPointElevations As New Dictionary(Of String, Object)
             For iRow As Integer = gsDataA.GetLowerBound(1) To clsDgCom.giNumRows
+                Dim sPoint As String = CStr(gsDataA(vCols(0), iRow))
+                If Not dicPointElevations.ContainsKey(sPoint) Then dicPointElevations(sPoint) = PointElevationFnO(sPoint)
                 Dim vResults As Object() = CalculateReadingFnA(gsDataA(vCols(1), iRow), gsDataA(vCols(2), iRow), gsDataA(vCols(3), iRow),
                                                                gsDataA(vCols(4), iRow), gsDataA(vCols(5), iRow),
-                                                               PointElevationFnO(CStr(gsDataA(vCols(0), iRow))), dAreaRatio, dtDescConsistency)
+                                                               dicPointElevations(sPoint), dAreaRatio, dtDescConsistency)
                 For i As Integer = 0 To 4
                     gsDataA(vCols(6 + i), iRow) = Convert.ToString(vResults(i))
                 Next
