@@ -16,13 +16,16 @@ Public Class clsMain
     ''' </summary>
     Private Shared CN_PROGRAMFILES_PATH As String = GetProgramFilesPath()
     Private Shared CN_ASSM_NAME_SPLIT() As Char = {","c}
+    Private Shared mbHandlersAdded As Boolean
     '-----
     ''' <summary>
     '''     Constructor.
     ''' </summary>
     Public Sub New()
-        ' Each construction adds one more pair of handlers to the AppDomain, and StartClass
+        ' Only the first instance adds the pair of handlers to the AppDomain, as StartClass
         ' constructs an instance on every call.
+        If mbHandlersAdded Then Exit Sub
+        mbHandlersAdded = True
         AddHandler System.AppDomain.CurrentDomain.AssemblyResolve, AddressOf CurrentDomain_AssemblyResolve
         AddHandler System.AppDomain.CurrentDomain.UnhandledException, AddressOf CurrentDomain_ExceptionUnhandled
     End Sub
@@ -59,16 +62,19 @@ Public Class clsMain
         strAssmName = args.Name.Split(CN_ASSM_NAME_SPLIT)
         strFileName = CN_PROGRAMFILES_PATH & strAssmName(0) & ".DLL"
 
-        ' Add-in assemblies are never loaded from disk. The first loaded cpttool or
-        ' datacorrectiontool assembly in GetAssemblies order is returned, and if none is loaded
-        ' the result is Nothing and the load fails.
+        ' Add-in assemblies are never loaded from disk. A loaded assembly of the requested name
+        ' is returned, else the first loaded cpttool or datacorrectiontool assembly in
+        ' GetAssemblies order, and if none is loaded the result is Nothing and the load fails.
         If args.Name.StartsWith("_velbelor.cpttool", StringComparison.CurrentCultureIgnoreCase) Then
             'Find an add-in assembly that is already loaded
             For Each assm As Assembly In System.AppDomain.CurrentDomain.GetAssemblies()
                 If assm.FullName.StartsWith("_velbelor.cpttool", StringComparison.CurrentCultureIgnoreCase) _
                   Or assm.FullName.StartsWith("_velbelor.datacorrectiontool", StringComparison.CurrentCultureIgnoreCase) Then
-                    assmReturn = assm
-                    Exit For
+                    If assmReturn Is Nothing Then assmReturn = assm
+                    If String.Equals(assm.GetName().Name, strAssmName(0), StringComparison.CurrentCultureIgnoreCase) Then
+                        assmReturn = assm
+                        Exit For
+                    End If
                 End If
             Next
         Else

@@ -11,6 +11,21 @@ Public Class SaveAndCalculationTests
     End Sub
 
     <Fact>
+    Public Sub CommandsAddTheAppDomainHandlersOnce()
+        Dim oProject As TestProject = TestProject.WithReadings()
+        oProject.Run("POINT", "Save")
+        oProject.Run("CPT_DATA", "AfterUpdatingGrid")
+        Assert.Equal({1, 1}, {AddInHandlers(GetType(ResolveEventHandler)), AddInHandlers(GetType(UnhandledExceptionEventHandler))})
+    End Sub
+
+    ''' <summary>The handlers of Velbelor.CptTool.clsMain that the AppDomain's private event fields of the type hold.</summary>
+    Private Shared Function AddInHandlers(ByVal tHandler As Type) As Integer
+        Return GetType(AppDomain).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(oField) oField.FieldType Is tHandler) _
+            .Select(Function(oField) CType(oField.GetValue(AppDomain.CurrentDomain), [Delegate])).Where(Function(oHandler) oHandler IsNot Nothing) _
+            .Sum(Function(oHandler) oHandler.GetInvocationList().Count(Function(oEach) TypeOf oEach.Target Is Velbelor.CptTool.clsMain))
+    End Function
+
+    <Fact>
     Public Sub SaveOfAChangedElevationRecalculatesThatPoint()
         Dim oProject As TestProject = TestProject.WithReadings()
         Dim oRules As BelleliaHost.Rules = oProject.Rules("POINT", "Save", "PointID = 'CPT1'")
