@@ -102,7 +102,7 @@ Public Class clsMain
             err = CType(args.ExceptionObject, System.Exception)
 
             System.Windows.Forms.MessageBox.Show(err.Message,
-                My.Application.Info.ProductName.ToString,
+                My.Application.Info.ProductName,
                 Windows.Forms.MessageBoxButtons.OK,
                 Windows.Forms.MessageBoxIcon.Error)
 
@@ -145,7 +145,7 @@ Public Class clsMain
                 clsDgCom.belleLiaRules.Success = (.ErrorCol = 0)
             End With
         Catch eError As Exception
-            Call clsDgCom.CreateBelleliaError(My.Application.Info.ProductName.ToString, eError)
+            Call clsDgCom.CreateBelleliaError(My.Application.Info.ProductName, eError)
         Finally
             System.Diagnostics.Trace.WriteLine("Out: " & Now.ToString("dd/MM/yyyy hh:mm:ss:fff tt") & " " & clsDgCom.belleLiaRules.ProcedureName.ToString)
             ' ReleaseComObject returns the remaining reference count, so the loop runs until the
@@ -181,14 +181,14 @@ Public Class clsMain
                 ' When the global parameters table itself is being saved, the setting is read from
                 ' the grid, because the database still holds the value from before the save.
                 If clsDgCom.belleLiaRules.GridData.TableName = oCptFields.CptGlobalParametersTable Then
-                    Dim GlobalParameter1Col As Integer
+                    Dim SuppressAutomaticCalculationCol As Integer
                     Dim gridDataParms As Object() = {oCptFields.CptGlobalParametersSuppressAutomaticCalculationField}
                     ' A False result is taken to mean the field was found, and gridDataParms(0)
                     ' then holds its column index.
                     If clsDgCom.InitFieldsFnB(gridDataParms) = False Then
-                        GlobalParameter1Col = gridDataParms(0)
+                        SuppressAutomaticCalculationCol = gridDataParms(0)
                         ' Only the first grid row is read.
-                        bSuppressAutomaticCalculation = clsDgCom.FalseFnB(clsDgCom.gsDataA(GlobalParameter1Col, clsDgCom.gsDataA.GetLowerBound(1)))
+                        bSuppressAutomaticCalculation = clsDgCom.FalseFnB(clsDgCom.gsDataA(SuppressAutomaticCalculationCol, clsDgCom.gsDataA.GetLowerBound(1)))
                     Else
                         bSuppressAutomaticCalculation = False
                     End If
@@ -202,11 +202,11 @@ Public Class clsMain
 
                 'Check the Elevation of each point
                 If .TableName = "POINT" Then
-                    Dim colDataValue As Integer
-                    For colDataValue = .DataArray.GetLowerBound(1) To .DataArray.GetUpperBound(1)
+                    Dim rowDataValue As Integer
+                    For rowDataValue = .DataArray.GetLowerBound(1) To .DataArray.GetUpperBound(1)
                         ' A negative BelleliaRecID compares the grid elevation with the stored one,
                         ' zero flags any elevation, and a positive BelleliaRecID is never checked.
-                        Select Case clsDgCom.BNFnD(.DataValue(.FieldCol("BelleliaRecID"), colDataValue))
+                        Select Case clsDgCom.BNFnD(.DataValue(.FieldCol("BelleliaRecID"), rowDataValue))
                             Case Is < 0
                                 'Compare with the elevation stored in the database
                                 If dRecHandle Is Nothing Then
@@ -214,23 +214,22 @@ Public Class clsMain
                                     dRecHandle.StartClass()
                                 End If
 
-                                Dim sSql As String = " SELECT Elevation FROM POINT WHERE PointID= '" & Convert.ToString(.DataValue(.FieldCol("PointID"), colDataValue)).Replace("'", "''") & "'"
+                                Dim sSql As String = " SELECT Elevation FROM POINT WHERE PointID= '" & Convert.ToString(.DataValue(.FieldCol("PointID"), rowDataValue)).Replace("'", "''") & "'"
                                 'Add Project Identifier if required
                                 sSql = clsDgCom.AddBelleliaProjectIDInSqlWhere(sSql)
 
-                                ' Despite its name, this holds the stored elevation of the point.
-                                Dim dPoint_Depth As Double = clsDgCom.BNFnD(dRecHandle.RunExecuteScalarFnO(sSql))
+                                Dim dPointElevation As Double = clsDgCom.BNFnD(dRecHandle.RunExecuteScalarFnO(sSql))
 
-                                Dim bElevation As Boolean = (dPoint_Depth <> clsDgCom.BNFnD(.DataValue(.FieldCol("Elevation"), colDataValue)))
+                                Dim bElevation As Boolean = (dPointElevation <> clsDgCom.BNFnD(.DataValue(.FieldCol("Elevation"), rowDataValue)))
 
                                 ' An elevation equal to Double.MaxValue never flags the point.
-                                If bElevation And clsDgCom.BNFnD(.DataValue(.FieldCol("Elevation"), colDataValue)) <> Double.MaxValue Then bDeleteDataTestResults = True
+                                If bElevation And clsDgCom.BNFnD(.DataValue(.FieldCol("Elevation"), rowDataValue)) <> Double.MaxValue Then bDeleteDataTestResults = True
 
                             Case Is > 0
 
                             Case 0
 
-                                If clsDgCom.BNFnD(.DataValue(.FieldCol("Elevation"), colDataValue)) <> Double.MaxValue Then bDeleteDataTestResults = True
+                                If clsDgCom.BNFnD(.DataValue(.FieldCol("Elevation"), rowDataValue)) <> Double.MaxValue Then bDeleteDataTestResults = True
 
                         End Select
 
@@ -244,7 +243,7 @@ Public Class clsMain
 
                             ' Quotes in PointID are doubled so the value stays inside the string
                             ' literal.
-                            Dim sSql As String = " SELECT Count(*) FROM " & oCptFields.CptDataTable & " WHERE " & "PointID" & "= '" & Convert.ToString(.DataValue(.FieldCol("PointID"), colDataValue)).Replace("'", "''") & "'"
+                            Dim sSql As String = " SELECT Count(*) FROM " & oCptFields.CptDataTable & " WHERE PointID= '" & Convert.ToString(.DataValue(.FieldCol("PointID"), rowDataValue)).Replace("'", "''") & "'"
                             'Add Project Identifier if required
                             sSql = clsDgCom.AddBelleliaProjectIDInSqlWhere(sSql)
 
