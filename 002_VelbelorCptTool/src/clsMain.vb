@@ -292,10 +292,10 @@ Public Class clsMain
     '''     The before commands event.  This is called before any belleLia command is run.
     ''' </summary>
     Public Sub BeforeCommand()
-        ' The check runs only in the log plot application, and only for command 641 or a command
+        ' The check runs only in the log plot application, and only for Recalc Table or a command
         ' listed as changing projects.
         If clsDgCom.belleLiaRules.CurrentApplication <> belleLia.gr_ApplicationCode.gr_AppLogPlot Then Exit Sub
-        If clsDgCom.belleLiaRules.CurrentCommand = 641 _
+        If clsDgCom.belleLiaRules.CurrentCommand = belleLia.belleLiaCommandIDs.gr_Cmd_RecalcTable _
           Or _Velbelor.CptTool.clsMain.igINTCommandsChangingProjects.Contains(clsDgCom.belleLiaRules.CurrentCommand) Then
             Dim obj As New _Velbelor.CptTool.clsMain
             obj.BeforeCommand()

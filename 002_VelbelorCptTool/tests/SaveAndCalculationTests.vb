@@ -80,7 +80,7 @@ Public Class SaveAndCalculationTests
         Assert.Equal("CPT1,,,,,;CPT1,,,,,;CPT1,,,,,;CPT2,,,,,", oProject.Query(Results))
 
         oRules = oProject.Rules("POINT", "BeforeCommand")
-        oRules.CurrentCommand = 641
+        oRules.CurrentCommand = belleLia.belleLiaCommandIDs.gr_Cmd_RecalcTable
         Assert.True(BelleliaHost.Host.Run(oRules), oRules.ErrorMessage)
         Assert.Equal(Calculated, oProject.Query(Results))
     End Sub
@@ -113,7 +113,7 @@ Public Class SaveAndCalculationTests
         oProject.Execute("INSERT INTO CPT_GLOBAL_PARAMETERS (Suppress_Automatic_Calculation, Area_Ratio, ProjectID) VALUES (0, 0.5, 2)")
         oProject.Execute("INSERT INTO CPT_DESC_CONSISTENCY (Description, Consistency, ProjectID) VALUES ('Silt', 'Stiff', 2)")
         Dim oRules As BelleliaHost.Rules = oProject.Rules("POINT", "BeforeCommand")
-        oRules.CurrentCommand = 641
+        oRules.CurrentCommand = belleLia.belleLiaCommandIDs.gr_Cmd_RecalcTable
         oRules.EnterpriseProjectIDField = "ProjectID"
         oRules.EnterpriseCurrPrjID = 2
         Assert.True(BelleliaHost.Host.Run(oRules), oRules.ErrorMessage)
