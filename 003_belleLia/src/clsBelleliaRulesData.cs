@@ -14,7 +14,7 @@ namespace belleLia {
     [Guid("35956C0B-9956-43AD-B763-389D77BA14BF")]
     [TypeLibType(((short)(16)))]
     [ComImport()]
-    public interface clsBelleliaRulesData___v0 {
+    public interface clsBelleliaRulesData {
         
         /// <summary>
         /// North and East are passed by reference and carry the result back, so callers must pass
